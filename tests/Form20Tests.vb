@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports DeskTiles.My
 
 ''' <summary>
 ''' The Websites tile's jobs, with its real default-instance forms. The test command points
