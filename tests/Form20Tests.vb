@@ -1,4 +1,3 @@
-
 ''' <summary>
 ''' The Websites tile's jobs, with its real default-instance forms. The test command points
 ''' BROWSER at stubs/browser, BROWSER_LOG at its log and HOME at a new folder for the settings.
