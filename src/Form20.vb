@@ -26,7 +26,7 @@ Public Class Form20
     ''' Drag code for the borderless form, which has no title bar. It only runs for presses on the
     ''' bare form; presses on the labels go to the labels.
     ''' </summary>
-    Private Sub Form2_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
+    Private Sub Form20_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
         drag = True
         ' Stores where the cursor grabbed the form, relative to its top-left corner, in screen
         ' coordinates. For example, with Left = 100 and the cursor at X = 130, mousex = 30.
@@ -34,7 +34,7 @@ Public Class Form20
         mousey = Windows.Forms.Cursor.Position.Y - Me.Top
     End Sub
 
-    Private Sub Form2_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub Form20_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If drag Then
             ' Subtracting the stored offset keeps the grab point under the cursor. For example,
             ' when the cursor moves to X = 180, Left = 180 - 30 = 150.
@@ -46,7 +46,7 @@ Public Class Form20
     ''' <summary>
     ''' Ends the drag, so later mouse moves leave the form in place.
     ''' </summary>
-    Private Sub Form2_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
+    Private Sub Form20_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
         drag = False
     End Sub
     Private Sub Form1_MouseDown(sender As Object, e As MouseEventArgs)
